@@ -1,0 +1,46 @@
+Public Class Form2
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
+        Form3.Show()
+    End Sub
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveButton.Click
+        ' With no selection, SelectedItem is Nothing and there is nothing to remove.
+        If WebsitesListBox.SelectedIndex < 0 Then Exit Sub
+        Dim dialog As DialogResult = MessageBox.Show("Remove '" & WebsitesListBox.SelectedItem & "' from list?", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+
+        If dialog = DialogResult.Yes Then
+            ' SelectedItem must be read before the list is cleared below; only the first matching
+            ' string is removed.
+            My.Settings.Websites.Remove(WebsitesListBox.SelectedItem)
+            My.Settings.Save()
+            ' Rebuilt from settings so the list shows exactly what was saved.
+            WebsitesListBox.Items.Clear()
+            For Each site As String In My.Settings.Websites
+                WebsitesListBox.Items.Add(site)
+            Next
+        ElseIf dialog = DialogResult.No Then
+            Exit Sub
+        End If
+    End Sub
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoButton.Click
+        MessageBox.Show("Delete all?")
+    End Sub
+    Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebsitesListBox.DoubleClick
+        ' Each selected item overwrites the text box, so only the last one stays.
+        For a As Integer = 0 To WebsitesListBox.SelectedItems.Count - 1
+            Form1.TextBox2.Text = WebsitesListBox.SelectedItems(a).ToString
+        Next
+        Me.Close()
+    End Sub
+
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Try
+            For Each site As String In My.Settings.Websites
+                WebsitesListBox.Items.Add(site)
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+End Class
