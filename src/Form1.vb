@@ -197,7 +197,7 @@ Public Class Form1
 
     ' Click Request A Feature Form Event Function
     Private Sub Btn_Request_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        frm_Request_Feature.Show()
+        Form2.Show()
     End Sub
 
     ' Click Start-Button Function
