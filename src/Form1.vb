@@ -76,8 +76,8 @@ Public Class Form1
             xmlDoc.LoadXml(GetWebPage("http://product-site.example/monitey/Version.XML"))
 
             ' Get Value VERSION and INFO Form File XML 
-            Dim Version As String = xmlDoc.SelectSingleNode("VERSION").InnerText
-            Dim Info As String = xmlDoc.SelectSingleNode("INFO").InnerText
+            Dim Version As String = xmlDoc.SelectSingleNode("/*/VERSION").InnerText
+            Dim Info As String = xmlDoc.SelectSingleNode("/*/INFO").InnerText
 
             ' Compare Version 
             If Not Curr_Version = Version Then
