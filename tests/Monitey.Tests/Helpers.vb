@@ -46,6 +46,7 @@ Module Helpers
                                             If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible AndAlso Box.DialogResult = DialogResult.None Then
                                                 Texts.Add(Box.Text & ": " & CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
                                                 Box.DialogResult = Answer
+                                                Exit For
                                             End If
                                         Next
                                     End Sub
