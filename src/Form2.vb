@@ -22,12 +22,16 @@ Public Class Form2
         End If
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoButton.Click
-        MessageBox.Show("Delete all?")
+        If MessageBox.Show("Delete all?", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            My.Settings.Websites?.Clear()
+            My.Settings.Save()
+            WebsitesListBox.Items.Clear()
+        End If
     End Sub
     Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebsitesListBox.DoubleClick
         ' Each selected item overwrites the text box, so only the last one stays.
         For a As Integer = 0 To WebsitesListBox.SelectedItems.Count - 1
-            Form1.TextBox2.Text = WebsitesListBox.SelectedItems(a).ToString
+            Form1.TextBox1.Text = WebsitesListBox.SelectedItems(a).ToString
         Next
         Me.Close()
     End Sub
