@@ -20,8 +20,8 @@ Module Helpers
     End Sub
 
     ' The main form as the start makes it: My.Application's OnCreateMainForm, then shown.
-    Friend Function OpenMainForm() As Monitey.Form1
-        ServeVersion(ProgramVersion)
+    Friend Function OpenMainForm(Optional ByVal SiteVersion As String = ProgramVersion) As Monitey.Form1
+        ServeVersion(SiteVersion)
         Dim App As Monitey.My.MyApplication = Monitey.My.MyProject.Application
         GetType(Monitey.My.MyApplication).GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(App, Nothing)
         Dim Main As Form = App.ApplicationContext.MainForm
