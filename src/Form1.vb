@@ -262,6 +262,11 @@ Public Class Form1
     ' Load Form Function Event
     Private Sub LoadMainForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' Run Once: Mono Raises Load Again Whenever ShowInTaskbar Changes
+        Static Loaded As Boolean
+        If Loaded Then Exit Sub
+        Loaded = True
+
         ' Check Update
         Check_Update()
 
