@@ -37,15 +37,23 @@ Module Helpers
         Monitey.My.MyProject.Forms.Form1 = Nothing
     End Sub
 
-    ' Runs Action; each MessageBox that it meets is answered with Answer. Returns their captions and texts.
-    Friend Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
+    ' Runs Action; each MessageBox that it meets is answered with Answer, and a file dialog gets FileName and
+    ' its accept button, or Cancel where FileName is Nothing. Returns the MessageBoxes' captions and texts.
+    Friend Function Answering(ByVal Answer As DialogResult, ByVal Action As Action, Optional ByVal FileName As String = Nothing) As List(Of String)
         Dim Texts As New List(Of String)
         Using Ticker As New Timer With {.Interval = 50}
             AddHandler Ticker.Tick, Sub()
-                                        For Each Box As Form In Application.OpenForms
-                                            If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible AndAlso Box.DialogResult = DialogResult.None Then
+                                        For Each Box As Form In Application.OpenForms.Cast(Of Form)().Reverse() ' The newest first
+                                            If Not Box.Visible OrElse Box.DialogResult <> DialogResult.None Then Continue For
+                                            If Box.GetType().Name = "MessageBoxForm" Then
                                                 Texts.Add(Box.Text & ": " & CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
                                                 Box.DialogResult = Answer
+                                                Exit For
+                                            ElseIf Box.AcceptButton IsNot Nothing Then
+                                                ' Clicked after this tick, so that a MessageBox it opens meets the next one.
+                                                Dim Choice As Button = CType(If(FileName Is Nothing, Box.CancelButton, Box.AcceptButton), Button)
+                                                If FileName IsNot Nothing Then Box.ActiveControl.Text = FileName
+                                                Box.BeginInvoke(New Action(AddressOf Choice.PerformClick))
                                                 Exit For
                                             End If
                                         Next
@@ -54,6 +62,11 @@ Module Helpers
             Action()
         End Using
         Return Texts
+    End Function
+
+    ' The texts of the tray icons' balloons on screen.
+    Friend Function Balloons() As IEnumerable(Of String)
+        Return Application.OpenForms.Cast(Of Form)().Where(Function(Balloon) Balloon.Visible AndAlso Balloon.GetType().Name = "BalloonWindow").Select(Function(Balloon) Balloon.Text)
     End Function
 
     ' Pumps the forms' messages until Condition holds, for 20 seconds at most.

@@ -33,6 +33,7 @@ Public Class MonitoringTests
                 Assert.StartsWith(Offline(0) & " : Ping - OFFLINE ", Main.RichTextBox1.Text)
                 Assert.Contains(Offline(1), Main.RichTextBox1.Text)
                 Assert.Equal(Color.Red.ToArgb(), ColorOf(Main, "OFFLINE").ToArgb())
+                Assert.Contains(Main.RichTextBox1.Lines(0).Substring((Offline(0) & " : Ping - OFFLINE ").Length), Balloons())
             Next
         Finally
             CloseForms()
