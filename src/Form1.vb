@@ -124,59 +124,72 @@ Public Class Form1
                 ' Close http connection
                 objResp.Close()
 
-                ' Insert text to Report RichtexBox
-                RichTextBox1.AppendText(TextBox1.Text + " : Ping")
+                ' Write The Report On The Form's Thread
+                Me.Invoke(Sub()
+                              ' Insert text to Report RichtexBox
+                              RichTextBox1.AppendText(TextBox1.Text + " : Ping")
 
-                ' Change text color to Green, then back to Black
-                RichTextBox1.SelectionColor = Color.Green
-                RichTextBox1.AppendText(" - ONLINE")
-                RichTextBox1.SelectionColor = Color.Black
-                RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
+                              ' Change text color to Green, then back to Black
+                              RichTextBox1.SelectionColor = Color.Green
+                              RichTextBox1.AppendText(" - ONLINE")
+                              RichTextBox1.SelectionColor = Color.Black
+                              RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
 
-                ' Move to new Line
-                RichTextBox1.AppendText(Environment.NewLine)
-                RichTextBox1.ScrollToCaret()
+                              ' Move to new Line
+                              RichTextBox1.AppendText(Environment.NewLine)
+                              RichTextBox1.ScrollToCaret()
+                          End Sub)
 
 
             ElseIf objResp.StatusCode = System.Net.HttpStatusCode.NotFound Then ' Failed Ping
                 ' Close http connection
                 objResp.Close()
 
-                ' Insert text to Report RichtexBox
-                RichTextBox1.AppendText(TextBox1.Text + " : Ping")
+                ' Write The Report On The Form's Thread
+                Me.Invoke(Sub()
+                              ' Insert text to Report RichtexBox
+                              RichTextBox1.AppendText(TextBox1.Text + " : Ping")
 
-                ' Change text color to Red, then back to Black
-                RichTextBox1.SelectionColor = Color.Red
-                RichTextBox1.AppendText(" - OFFLINE " + objResp.StatusCode.ToString())
-                RichTextBox1.SelectionColor = Color.Black
-                RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
+                              ' Change text color to Red, then back to Black
+                              RichTextBox1.SelectionColor = Color.Red
+                              RichTextBox1.AppendText(" - OFFLINE " + objResp.StatusCode.ToString())
+                              RichTextBox1.SelectionColor = Color.Black
+                              RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
 
-                ' Move to new Line
-                RichTextBox1.AppendText(Environment.NewLine)
-                RichTextBox1.ScrollToCaret()
+                              ' Move to new Line
+                              RichTextBox1.AppendText(Environment.NewLine)
+                              RichTextBox1.ScrollToCaret()
 
-                ' Show Balloon To Sys-Tray
-                NotifyIcon1.ShowBalloonTip(1000, "Monitey Alert", "Monitoring connection error !!!", ToolTipIcon.Info)
+                              ' Show Balloon To Sys-Tray
+                              NotifyIcon1.ShowBalloonTip(1000, "Monitey Alert", "Monitoring connection error !!!", ToolTipIcon.Info)
+                          End Sub)
+
+            Else
+                ' Close http connection
+                objResp.Close()
 
             End If
 
-        Catch ex As Net.WebException
+        Catch ex As Exception
 
-            ' Insert text to Report RichtexBox
-            RichTextBox1.AppendText(TextBox1.Text + " : Ping")
+            ' Write The Report On The Form's Thread
+            Me.Invoke(Sub()
+                          ' Insert text to Report RichtexBox
+                          RichTextBox1.AppendText(TextBox1.Text + " : Ping")
 
-            ' Change text color to Red, then back to Black
-            RichTextBox1.SelectionColor = Color.Red
-            RichTextBox1.AppendText(" - OFFLINE " + ex.Message.ToString())
-            RichTextBox1.SelectionColor = Color.Black
-            RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
+                          ' Change text color to Red, then back to Black
+                          RichTextBox1.SelectionColor = Color.Red
+                          RichTextBox1.AppendText(" - OFFLINE " + ex.Message.ToString())
+                          RichTextBox1.SelectionColor = Color.Black
+                          RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
 
-            ' Move to new Line
-            RichTextBox1.AppendText(Environment.NewLine)
-            RichTextBox1.ScrollToCaret()
+                          ' Move to new Line
+                          RichTextBox1.AppendText(Environment.NewLine)
+                          RichTextBox1.ScrollToCaret()
 
-            ' Show Balloon To Sys-Tray
-            NotifyIcon1.ShowBalloonTip(1000, "Monitey Alert", ex.Message.ToString(), ToolTipIcon.Info)
+                          ' Show Balloon To Sys-Tray
+                          NotifyIcon1.ShowBalloonTip(1000, "Monitey Alert", ex.Message.ToString(), ToolTipIcon.Info)
+                      End Sub)
 
         End Try
 
@@ -200,11 +213,14 @@ Public Class Form1
         Form2.Show()
     End Sub
 
+    ' Thread For Monitoring
+    Private MonitorThread As Threading.Thread
+
     ' Click Start-Button Function
     Private Sub Btn_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        ' Thread For Monitoring
-        Dim MonitorThread As Threading.Thread
+        ' Interval In Minutes
+        Dim Interval As Integer
 
         ' Reset System Idle Timer
         SetThreadExecutionState(ExecutionState.ES_SYSTEM_REQUIRED)
@@ -214,9 +230,9 @@ Public Class Form1
 
         ' New Thread For Monitoring
         MonitorThread = New Threading.Thread(Sub()
-                                                 Do While My.Settings.Monitor
-                                                     ConnectionAvailable(TextBox1.Text.ToString())
-                                                     Threading.Thread.Sleep(60000 * CInt(TextBox2.Text))
+                                                 Do While My.Settings.Monitor AndAlso MonitorThread Is Threading.Thread.CurrentThread ' Until Stop Or A New Start
+                                                     ConnectionAvailable(Me.Invoke(Function() TextBox1.Text.ToString()))
+                                                     Threading.Thread.Sleep(60000 * Interval)
                                                  Loop
                                                  If Not My.Settings.Monitor Then
                                                      MonitorThread.Abort()
@@ -240,7 +256,13 @@ Public Class Form1
 
             End If
 
-            If CInt(TextBox2.Text) = 0 Then ' If Interval = 0 Test Ping And Exit Sub
+            If IsNumeric(TextBox2.Text) = False OrElse CInt(TextBox2.Text) < 0 Then ' Empty Or Invalid Interval
+                MessageBox.Show("Interval Empty or Invalid...", "Monitey", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
+            Interval = CInt(TextBox2.Text)
+
+            If Interval = 0 Then ' If Interval = 0 Test Ping And Exit Sub
                 ConnectionAvailable(TextBox1.Text.ToString())
                 Exit Sub
             Else
@@ -252,6 +274,7 @@ Public Class Form1
             End If
 
             If MonitorThread.IsAlive = False Then ' Is Thread Not Running ?
+                MonitorThread.IsBackground = True ' Ends With The Program
                 MonitorThread.Start()
             End If
 

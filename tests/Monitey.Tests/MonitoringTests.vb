@@ -21,11 +21,11 @@ Public Class MonitoringTests
     End Sub
 
     <Fact>
-    Sub SinglePingOfAMissingPageOrAClosedPortIsOffline()
+    Sub SinglePingOfAMissingPageAClosedPortOrAMalformedAddressIsOffline()
         Dim Main As Monitey.Form1 = OpenMainForm()
         Try
-            ' A page the server does not have, and a port where nothing listens.
-            For Each Offline As String() In {New String() {"http://127.0.0.1:" & Site.Port & "/missing", "(404)"}, New String() {"http://127.0.0.1:9/", ""}}
+            ' A page the server does not have, a port where nothing listens, and a host name with a space.
+            For Each Offline As String() In {New String() {"http://127.0.0.1:" & Site.Port & "/missing", "(404)"}, New String() {"http://127.0.0.1:9/", ""}, New String() {"http://exa mple/", "Invalid URI"}}
                 Main.RichTextBox1.Clear()
                 Main.TextBox1.Text = Offline(0)
                 Main.Button3.PerformClick()
@@ -41,9 +41,11 @@ Public Class MonitoringTests
     End Sub
 
     <Fact>
-    Sub MonitoringPingsAtOnceUntilStop()
+    Sub MonitoringPingsAtOnceUntilStopAndOnlyTheLastStartGoesOn()
         Dim Main As Monitey.Form1 = OpenMainForm()
         Try
+            ' The monitoring thread must reach the form through the form's own thread.
+            Control.CheckForIllegalCrossThreadCalls = True
             Main.TextBox1.Text = OnlineAddress
             Main.TextBox2.Text = "1"
             Main.Button3.PerformClick()
@@ -57,13 +59,22 @@ Public Class MonitoringTests
             Assert.Equal("Start", Main.Button3.Text)
             Assert.True(Main.Button3.Enabled)
             Assert.False(Main.Button4.Enabled)
+
+            ' Started again while the stopped thread sleeps: a minute later only the new thread pings.
+            Main.Button3.PerformClick()
+            Assert.True(WaitFor(Function() Main.RichTextBox1.Lines.Count(Function(Line) Line.Contains("Date >")) = 2))
+            Dim Later As Date = Now.AddSeconds(63)
+            Do Until WaitFor(Function() Now > Later) : Loop
+            Assert.Equal(3, Main.RichTextBox1.Lines.Count(Function(Line) Line.Contains("Date >")))
+            Main.Button4.PerformClick()
         Finally
+            Control.CheckForIllegalCrossThreadCalls = False
             CloseForms()
         End Try
     End Sub
 
     <Fact>
-    Sub AnEmptyShortOrNonHttpAddressIsWarnedOfAndNotPinged()
+    Sub AnEmptyShortOrNonHttpAddressOrAnEmptyIntervalIsWarnedOfAndNotPinged()
         Dim Main As Monitey.Form1 = OpenMainForm()
         Try
             For Each Address As String In {"", "http:/", "ftp://127.0.0.1/"}
@@ -71,6 +82,9 @@ Public Class MonitoringTests
                 Dim Warnings As List(Of String) = Answering(DialogResult.OK, Sub() Main.Button3.PerformClick())
                 Assert.StartsWith("Monitey: Server Address Empty or Invalid...", Assert.Single(Warnings))
             Next
+            Main.TextBox1.Text = OnlineAddress
+            Main.TextBox2.Text = ""
+            Assert.Equal("Monitey: Interval Empty or Invalid...", Assert.Single(Answering(DialogResult.OK, Sub() Main.Button3.PerformClick())))
             Assert.Equal("", Main.RichTextBox1.Text)
             Assert.True(Main.Button3.Enabled)
         Finally
