@@ -328,16 +328,16 @@ Public Class Form1
         SaveFileDialog1.CheckPathExists = True
         SaveFileDialog1.Title = "Save"
 
-        SaveFileDialog1.ShowDialog(Me)
+        If SaveFileDialog1.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
 
         Dim writer As System.IO.StreamWriter
         Try
-            writer = System.IO.File.AppendText(SaveFileDialog1.FileName)
+            writer = System.IO.File.CreateText(SaveFileDialog1.FileName)
             writer.Write(RichTextBox1.Text)
             writer.Flush()
             writer.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Monitey", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
         End Try
 
 

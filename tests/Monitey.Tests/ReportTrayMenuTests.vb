@@ -5,7 +5,7 @@ Imports System.Reflection
 Public Class ReportTrayMenuTests
 
     <Fact>
-    Sub SaveAppendsTheReportToTheChosenFileAndCancelWritesNothing()
+    Sub SaveWritesTheReportToTheChosenFileAndCancelWritesNothing()
         Dim Main As Monitey.Form1 = OpenMainForm()
         Dim Saved As String = Path.Combine(SiteFolder, "report.txt")
         Try
@@ -13,10 +13,10 @@ Public Class ReportTrayMenuTests
             Assert.Empty(Answering(DialogResult.OK, Sub() Main.Button2.PerformClick(), Saved))
             Main.RichTextBox1.Text = "second"
             Answering(DialogResult.OK, Sub() Main.Button2.PerformClick(), Saved) ' The dialog asks whether to overwrite the file
-            Assert.Equal("firstsecond", File.ReadAllText(Saved))
+            Assert.Equal("second", File.ReadAllText(Saved))
 
             Assert.Empty(Answering(DialogResult.OK, Sub() Main.Button2.PerformClick(), Nothing))
-            Assert.Equal("firstsecond", File.ReadAllText(Saved))
+            Assert.Equal("second", File.ReadAllText(Saved))
         Finally
             CloseForms()
         End Try
