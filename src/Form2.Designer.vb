@@ -26,21 +26,21 @@ Partial Class Form2
         Me.WebsitesListBox = New System.Windows.Forms.ListBox()
         Me.AddButton = New System.Windows.Forms.Button()
         Me.RemoveButton = New System.Windows.Forms.Button()
-        Me.InfoButton = New System.Windows.Forms.Button()
+        Me.ClearAllButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'WebsitesListBox
         '
         Me.WebsitesListBox.FormattingEnabled = True
         Me.WebsitesListBox.Location = New System.Drawing.Point(12, 10)
-        Me.WebsitesListBox.Name = "ListBox1"
+        Me.WebsitesListBox.Name = "WebsitesListBox"
         Me.WebsitesListBox.Size = New System.Drawing.Size(260, 212)
         Me.WebsitesListBox.TabIndex = 0
         '
         'AddButton
         '
         Me.AddButton.Location = New System.Drawing.Point(12, 229)
-        Me.AddButton.Name = "Button1"
+        Me.AddButton.Name = "AddButton"
         Me.AddButton.Size = New System.Drawing.Size(75, 23)
         Me.AddButton.TabIndex = 1
         Me.AddButton.Text = "Add"
@@ -49,27 +49,27 @@ Partial Class Form2
         'RemoveButton
         '
         Me.RemoveButton.Location = New System.Drawing.Point(105, 229)
-        Me.RemoveButton.Name = "Button2"
+        Me.RemoveButton.Name = "RemoveButton"
         Me.RemoveButton.Size = New System.Drawing.Size(75, 23)
         Me.RemoveButton.TabIndex = 2
         Me.RemoveButton.Text = "Remove"
         Me.RemoveButton.UseVisualStyleBackColor = True
         '
-        'InfoButton
+        'ClearAllButton
         '
-        Me.InfoButton.Location = New System.Drawing.Point(197, 229)
-        Me.InfoButton.Name = "Button3"
-        Me.InfoButton.Size = New System.Drawing.Size(75, 23)
-        Me.InfoButton.TabIndex = 3
-        Me.InfoButton.Text = "Clear All"
-        Me.InfoButton.UseVisualStyleBackColor = True
+        Me.ClearAllButton.Location = New System.Drawing.Point(197, 229)
+        Me.ClearAllButton.Name = "ClearAllButton"
+        Me.ClearAllButton.Size = New System.Drawing.Size(75, 23)
+        Me.ClearAllButton.TabIndex = 3
+        Me.ClearAllButton.Text = "Clear All"
+        Me.ClearAllButton.UseVisualStyleBackColor = True
         '
         'Form2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(284, 262)
-        Me.Controls.Add(Me.InfoButton)
+        Me.Controls.Add(Me.ClearAllButton)
         Me.Controls.Add(Me.RemoveButton)
         Me.Controls.Add(Me.AddButton)
         Me.Controls.Add(Me.WebsitesListBox)
@@ -84,5 +84,5 @@ Partial Class Form2
     Friend WithEvents WebsitesListBox As System.Windows.Forms.ListBox
     Friend WithEvents AddButton As System.Windows.Forms.Button
     Friend WithEvents RemoveButton As System.Windows.Forms.Button
-    Friend WithEvents InfoButton As System.Windows.Forms.Button
+    Friend WithEvents ClearAllButton As System.Windows.Forms.Button
 End Class

@@ -1,8 +1,8 @@
 Public Class Form2
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
+    Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
         Form3.Show()
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveButton.Click
+    Private Sub RemoveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveButton.Click
         ' With no selection, SelectedItem is Nothing and there is nothing to remove.
         If WebsitesListBox.SelectedIndex < 0 Then Exit Sub
         Dim dialog As DialogResult = MessageBox.Show("Remove '" & WebsitesListBox.SelectedItem & "' from list?", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -21,14 +21,14 @@ Public Class Form2
             Exit Sub
         End If
     End Sub
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoButton.Click
+    Private Sub ClearAllButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAllButton.Click
         If MessageBox.Show("Delete all?", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             My.Settings.Websites?.Clear()
             My.Settings.Save()
             WebsitesListBox.Items.Clear()
         End If
     End Sub
-    Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebsitesListBox.DoubleClick
+    Private Sub WebsitesListBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebsitesListBox.DoubleClick
         ' Each selected item overwrites the text box, so only the last one stays.
         For a As Integer = 0 To WebsitesListBox.SelectedItems.Count - 1
             Form1.TextBox1.Text = WebsitesListBox.SelectedItems(a).ToString

@@ -72,13 +72,13 @@ Public Class WebsitesTests
     Sub ClearAllAsksAndEmptiesTheList()
         Try
             ' Before any website was ever saved, Websites is Nothing.
-            Answering(DialogResult.Yes, Sub() OpenWebsites().InfoButton.PerformClick())
+            Answering(DialogResult.Yes, Sub() OpenWebsites().ClearAllButton.PerformClick())
             CloseForms()
 
             Dim Websites As Monitey.Form2 = OpenWebsites("http://a.example/", "http://b.example/")
-            Assert.Equal("Question: Delete all?", Assert.Single(Answering(DialogResult.No, Sub() Websites.InfoButton.PerformClick())))
+            Assert.Equal("Question: Delete all?", Assert.Single(Answering(DialogResult.No, Sub() Websites.ClearAllButton.PerformClick())))
             Assert.Equal(2, Listed(Websites).Length)
-            Answering(DialogResult.Yes, Sub() Websites.InfoButton.PerformClick())
+            Answering(DialogResult.Yes, Sub() Websites.ClearAllButton.PerformClick())
             Assert.Empty(Listed(Websites))
             Settings.Reload()
             Assert.Empty(Settings.Websites)
