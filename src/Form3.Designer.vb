@@ -26,14 +26,14 @@ Partial Class Form3
         Me.UrlLabel = New System.Windows.Forms.Label()
         Me.UrlTextBox = New System.Windows.Forms.TextBox()
         Me.SaveButton = New System.Windows.Forms.Button()
-        Me.CancelButton = New System.Windows.Forms.Button()
+        Me.CancelAddButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'UrlLabel
         '
         Me.UrlLabel.AutoSize = True
         Me.UrlLabel.Location = New System.Drawing.Point(13, 20)
-        Me.UrlLabel.Name = "Label2"
+        Me.UrlLabel.Name = "UrlLabel"
         Me.UrlLabel.Size = New System.Drawing.Size(32, 13)
         Me.UrlLabel.TabIndex = 1
         Me.UrlLabel.Text = "URL:"
@@ -41,7 +41,7 @@ Partial Class Form3
         'UrlTextBox
         '
         Me.UrlTextBox.Location = New System.Drawing.Point(47, 17)
-        Me.UrlTextBox.Name = "TextBox2"
+        Me.UrlTextBox.Name = "UrlTextBox"
         Me.UrlTextBox.Size = New System.Drawing.Size(197, 20)
         Me.UrlTextBox.TabIndex = 3
         Me.UrlTextBox.Text = "http://"
@@ -49,27 +49,27 @@ Partial Class Form3
         'SaveButton
         '
         Me.SaveButton.Location = New System.Drawing.Point(66, 49)
-        Me.SaveButton.Name = "Button1"
+        Me.SaveButton.Name = "SaveButton"
         Me.SaveButton.Size = New System.Drawing.Size(75, 23)
         Me.SaveButton.TabIndex = 4
         Me.SaveButton.Text = "Submit"
         Me.SaveButton.UseVisualStyleBackColor = True
         '
-        'CancelButton
+        'CancelAddButton
         '
-        Me.CancelButton.Location = New System.Drawing.Point(169, 49)
-        Me.CancelButton.Name = "Button2"
-        Me.CancelButton.Size = New System.Drawing.Size(75, 23)
-        Me.CancelButton.TabIndex = 5
-        Me.CancelButton.Text = "Cancel"
-        Me.CancelButton.UseVisualStyleBackColor = True
+        Me.CancelAddButton.Location = New System.Drawing.Point(169, 49)
+        Me.CancelAddButton.Name = "CancelAddButton"
+        Me.CancelAddButton.Size = New System.Drawing.Size(75, 23)
+        Me.CancelAddButton.TabIndex = 5
+        Me.CancelAddButton.Text = "Cancel"
+        Me.CancelAddButton.UseVisualStyleBackColor = True
         '
         'Form3
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(266, 93)
-        Me.Controls.Add(Me.CancelButton)
+        Me.Controls.Add(Me.CancelAddButton)
         Me.Controls.Add(Me.SaveButton)
         Me.Controls.Add(Me.UrlTextBox)
         Me.Controls.Add(Me.UrlLabel)
@@ -86,5 +86,5 @@ Partial Class Form3
     Friend WithEvents UrlLabel As System.Windows.Forms.Label
     Friend WithEvents UrlTextBox As System.Windows.Forms.TextBox
     Friend WithEvents SaveButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents CancelAddButton As System.Windows.Forms.Button
 End Class

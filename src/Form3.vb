@@ -1,7 +1,7 @@
 Imports System.Collections.Specialized
 
 Public Class Form3
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         ' This setting has no default value, so it stays Nothing until the first address is saved.
         If My.Settings.Websites Is Nothing Then
             My.Settings.Websites = New StringCollection
@@ -34,7 +34,7 @@ ender:
             Form2.WebsitesListBox.Items.Add(site)
         Next
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub CancelAddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelAddButton.Click
         Me.Close()
     End Sub
 

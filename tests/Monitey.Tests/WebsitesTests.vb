@@ -44,7 +44,7 @@ Public Class WebsitesTests
 
             Websites.AddButton.PerformClick()
             Adding = Monitey.My.MyProject.Forms.Form3
-            Adding.CancelButton.PerformClick()
+            Adding.CancelAddButton.PerformClick()
             Assert.True(Adding.IsDisposed)
         Finally
             CloseForms()
