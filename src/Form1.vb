@@ -11,7 +11,7 @@ Public Class Form1
     End Enum
 
     ' Keep System Awake API
-    Private Declare Auto Function SetThreadExecutionState Lib "Kernel32.DLL" (ByVal p0 As ExecutionState) As ExecutionState
+    Private Declare Auto Function SetThreadExecutionState Lib "Kernel32.DLL" (ByVal esFlags As ExecutionState) As ExecutionState
 
 
     Sub New()
@@ -179,7 +179,7 @@ Public Class Form1
 
                           ' Change text color to Red, then back to Black
                           RichTextBox1.SelectionColor = Color.Red
-                          RichTextBox1.AppendText(" - OFFLINE " + ex.Message.ToString())
+                          RichTextBox1.AppendText(" - OFFLINE " + ex.Message)
                           RichTextBox1.SelectionColor = Color.Black
                           RichTextBox1.AppendText(Environment.NewLine + "     Date > " + Now)
 
@@ -188,7 +188,7 @@ Public Class Form1
                           RichTextBox1.ScrollToCaret()
 
                           ' Show Balloon To Sys-Tray
-                          NotifyIcon1.ShowBalloonTip(1000, "Monitey Alert", ex.Message.ToString(), ToolTipIcon.Info)
+                          NotifyIcon1.ShowBalloonTip(1000, "Monitey Alert", ex.Message, ToolTipIcon.Info)
                       End Sub)
 
         End Try
@@ -208,8 +208,8 @@ Public Class Form1
 
     End Sub
 
-    ' Click Request A Feature Form Event Function
-    Private Sub Btn_Request_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    ' Click Websites Form Event Function
+    Private Sub Btn_Websites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Form2.Show()
     End Sub
 
@@ -231,7 +231,7 @@ Public Class Form1
         ' New Thread For Monitoring
         MonitorThread = New Threading.Thread(Sub()
                                                  Do While My.Settings.Monitor AndAlso MonitorThread Is Threading.Thread.CurrentThread ' Until Stop Or A New Start
-                                                     ConnectionAvailable(Me.Invoke(Function() TextBox1.Text.ToString()))
+                                                     ConnectionAvailable(Me.Invoke(Function() TextBox1.Text))
                                                      Threading.Thread.Sleep(60000 * Interval)
                                                  Loop
                                                  If Not My.Settings.Monitor Then
@@ -263,7 +263,7 @@ Public Class Form1
             Interval = CInt(TextBox2.Text)
 
             If Interval = 0 Then ' If Interval = 0 Test Ping And Exit Sub
-                ConnectionAvailable(TextBox1.Text.ToString())
+                ConnectionAvailable(TextBox1.Text)
                 Exit Sub
             Else
                 ' Disable and Enable Button
